@@ -1,0 +1,315 @@
+Imports System.IO
+Imports System.Drawing.Imaging
+
+Partial Public Class Photo_Caption
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Set_Font()
+
+        ' Later checks overwrite earlier ones, so they must stay in ascending order. A width of
+        ' 1200 ends as 28. A width of exactly 200 matches neither of the first two tests and keeps
+        ' the previous size.
+        If CDbl(Image_Width.Text) < 200 Then
+            Font_Size.Text = "8"
+        End If
+        If CDbl(Image_Width.Text) > 200 Then
+            Font_Size.Text = "10"
+        End If
+        If CDbl(Image_Width.Text) > 500 Then
+            Font_Size.Text = "14"
+        End If
+        If CDbl(Image_Width.Text) > 1000 Then
+            Font_Size.Text = "28"
+        End If
+        If CDbl(Image_Width.Text) > 2000 Then
+            Font_Size.Text = "36"
+        End If
+        If CDbl(Image_Width.Text) > 3000 Then
+            Font_Size.Text = "48"
+        End If
+        If CDbl(Image_Width.Text) > 4000 Then
+            Font_Size.Text = "56"
+        End If
+        If CDbl(Image_Width.Text) > 5000 Then
+            Font_Size.Text = "72"
+        End If
+
+        ' The size must lie within NumericUpDown5's Minimum and Maximum, or assigning Value
+        ' throws. Font_Size must hold a whole number for CInt.
+        Dim x As Integer
+        x = CInt(Font_Size.Text)
+        NumericUpDown5.Value = x
+        imagew.Text = Image_Width.Text
+        imageh.Text = Image_Height.Text
+
+    End Sub
+
+    Private Sub CaptionTXT_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CaptionTXT.TextChanged
+        ' Stopping before starting restarts the interval, so a burst of changes produces a single
+        ' Tick after the last one.
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    Private Sub Font_Color_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Font_Color.Click
+        ColorDialog1.ShowDialog()
+        Font_Color.BackColor = ColorDialog1.Color
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    Private Sub Font_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Font_Button.Click
+        ' CInt throws if Font_Size does not hold a number.
+        Dim F_Size = CInt(Font_Size.Text)
+        Dim FontDialog = New FontDialog
+        FontDialog.ShowColor = True
+        FontDialog.AllowScriptChange = True
+        FontDialog.FontMustExist = True
+        FontDialog.ShowApply = True
+        ' The four tests cover every Bold and Italic combination, so the dialog always opens with
+        ' a font set.
+        If Bold_Check.Checked = True And Italic_Check.Checked = False Then
+            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Bold)
+        End If
+        If Bold_Check.Checked = False And Italic_Check.Checked = True Then
+            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Italic)
+        End If
+        If Bold_Check.Checked = True And Italic_Check.Checked = True Then
+            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Bold Or FontStyle.Italic)
+        End If
+        If Bold_Check.Checked = False And Italic_Check.Checked = False Then
+            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Regular)
+        End If
+
+        'calls the dialog box
+        If FontDialog.ShowDialog() = DialogResult.OK Then
+        End If
+        'set the text fonts settings with the users settings
+        If FontDialog.Font.Underline = True Then Underline_Check.Checked = True
+        If FontDialog.Font.Strikeout = True Then Strikeout_check.Checked = True
+        If FontDialog.Font.Bold = True Then Bold_Check.Checked = True
+        If FontDialog.Font.Italic = True Then Italic_Check.Checked = True
+        FontComboBox.Text = FontDialog.Font.Name
+        Font_Size.Text = FontDialog.Font.Size
+        Font_Color.BackColor = FontDialog.Color
+        ' The list shows the chosen face at size 8 whatever the caption size is.
+        FontComboBox.Font = New Font(FontComboBox.Text, 8)
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    Private Sub Browse_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Browse_Button.Click
+        ImageNumber.Visible = False
+        BackBtn.Visible = False
+        ForwardBtn.Visible = False
+        HomeBtn.Visible = False
+        oflabel.Visible = False
+        listc.Visible = False
+        ListBox1.Items.Clear()
+        Dim PicDialog = New OpenFileDialog
+        PicDialog.InitialDirectory = Application.StartupPath
+        PicDialog.Filter = "jpeg files (*.jpg)|*.jpg|All files (*.Jpg)|*.JPG"
+        ' FilterIndex is 1-based, so this preselects the second filter entry.
+        PicDialog.FilterIndex = 2
+        PicDialog.RestoreDirectory = True
+        Dim probe_filename As String
+        Dim probedir As String
+        If PicDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            'Read the contents of the file into a stream
+            Current_File = PicDialog.FileName.ToString()
+            ListBox1.Items.Add(Path.GetFileName(Current_File))
+            Dim Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
+            'Set the picture box to the stream that was read
+            Original_Image.Image = Bitmap.FromStream(Image_Stream)
+
+            'close the stream
+            Image_Stream.Close()
+            Image_Name.Visible = True
+
+            Dim image As Image
+            Dim imageold = Original_Image.Width
+            ' The image is opened a second time only to read its size. Disposing it releases the
+            ' lock FromFile holds on the file.
+            image = System.Drawing.Image.FromFile(Current_File)
+            Image_Width.Text = image.Size.Width
+            Image_Height.Text = image.Size.Height
+
+            image.Dispose()
+            Image_Name.Text = Current_File
+
+            GetExif(Current_File)
+
+            Margin_Botton.Enabled = True
+            Margin_top.Enabled = True
+            Margin_left.Enabled = True
+            Margin_Right.Enabled = True
+            BackGround_Color.Enabled = True
+            Font_Color.Enabled = True
+            Font_Button.Enabled = True
+            Font_Size.Enabled = True
+            Bold_Check.Enabled = True
+            Italic_Check.Enabled = True
+            Strikeout_check.Enabled = True
+            Underline_Check.Enabled = True
+            Create_Caption.Enabled = True
+            Open_imagebtn.Enabled = True
+            Align_Left.Enabled = True
+            Algin_Center.Enabled = True
+            SaveImgDesc.Enabled = True
+            FontComboBox.Enabled = True
+            UseImgDesc.Enabled = True
+            NumericUpDown1.Enabled = True
+            NumericUpDown2.Enabled = True
+            NumericUpDown3.Enabled = True
+            NumericUpDown4.Enabled = True
+            NumericUpDown5.Enabled = True
+            BackGround_Color.Enabled = True
+            RadioTop.Enabled = True
+            Radiobottom.Enabled = True
+            RadioTop.Checked = True
+            attachbtn.Enabled = True
+            PicDialog.Dispose()
+
+
+            CaptionTXT.Enabled = True
+
+
+            ' This runs after Image_Width is filled, because Set_Font reads it.
+            Set_Font()
+            If UseImgDesc.Checked = True Then CaptionTXT.Text = Me.Meta_Image_description.Text
+
+        End If
+
+        ' These lines run even when the dialog was cancelled, so they rebuild from the image
+        ' already shown. C:\Pics\a.jpg gives C:\Pics\tempa.jpg.
+        probe_filename = Path.GetFileName(Image_Name.Text)
+        probedir = Path.GetDirectoryName(Image_Name.Text)
+        TempSave.Text = probedir & "\" & "temp" & probe_filename
+        lastsaved.Text = Image_Name.Text
+
+        ' Stepping up and back raises ValueChanged even when the value is already 0, where the
+        ' assignment below would raise nothing.
+        NumericUpDown1.UpButton()
+        NumericUpDown1.DownButton()
+        NumericUpDown1.Value = 0
+        NumericUpDown2.Value = 0
+        NumericUpDown3.Value = 0
+        NumericUpDown4.Value = 0
+
+    End Sub
+
+    Private Sub Create_Caption_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Create_Caption.Click
+
+        ' When only the description is being saved, no file is written and the caption is copied
+        ' into the description field instead.
+        If saveimdesonly.Checked = False Then
+
+            Dim saveonlyname As String
+            Dim SaveDialog = New SaveFileDialog
+
+            saveonlyname = Path.GetFileName(lastsaved.Text)
+
+            SaveDialog.FileName = saveonlyname
+
+            SaveDialog.Filter = "JPG files (*.Jpg)|*.JPG|All files (*.*)|*.*"
+
+            ' Cancelling also skips the description write below.
+            If SaveDialog.ShowDialog() <> DialogResult.OK Then
+                Return
+            End If
+
+            lastsaved.Visible = True
+            ' This writes whatever bitmap the picture box holds, as JPEG, to the chosen path.
+            Original_Image.Image.Save(SaveDialog.FileName, ImageFormat.Jpeg)
+
+            Current_File = SaveDialog.FileName
+
+            Image_Name.Text = SaveDialog.FileName
+
+            lastsaved.Text = SaveDialog.FileName
+
+
+            Dim tempnam As String
+
+            tempnam = TempSave.Text
+
+            ' The temp copy is removed only after a real save.
+            If System.IO.File.Exists(tempnam) Then
+                File.Delete(tempnam)
+            End If
+        Else
+            lastsaved.Text = Current_File
+            Meta_Image_description.Text = CaptionTXT.Text
+        End If
+
+        If SaveImgDesc.Checked = True Then
+            ' PerformClick raises Click only when the button can be selected, so it is shown just
+            ' long enough to fire.
+            Imgdesbtn.Visible = True
+            Imgdesbtn.PerformClick()
+            Imgdesbtn.Visible = False
+        End If
+
+        ' This is hidden again after either branch, including description-only saves.
+        lastsaved.Visible = False
+
+    End Sub
+
+    Private Sub BackGround_Color_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackGround_Color.Click
+        ColorDialog1.ShowDialog()
+        BackGround_Color.BackColor = ColorDialog1.Color
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    Private Sub Photo_Caption_mousehover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseHover
+        Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Radiobottom starts disabled here and is enabled once an image is opened.
+    ''' </summary>
+    Private Sub Photo_Caption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        BindCombo2()
+        Font_Size.Height = 20
+
+        FontComboBox.Text = "Arial"
+
+        Create_Caption.Text = "Save Image"
+        HelpProvider1.HelpNamespace = strHelpPath
+        i00SpellCheck.SpellCheckFormExtension.EnableSpellCheck(Me.CaptionTXT)
+
+        Dim SelClass As Object
+
+        ' GetValue returns Nothing when the key is absent, which leaves the text box empty.
+        SelClass = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Classes\.jpg", "", Nothing)
+        JpgASSocProgram.Text = SelClass
+
+        JpgASSocProgram.Text = JpgASSocProgram.Text.Replace(".jpg", "")
+
+        Open_imagebtn.Text = "Edit image with " & JpgASSocProgram.Text
+        Radiobottom.Enabled = False
+
+    End Sub
+
+    Private Sub Align_Left_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Align_Left.CheckedChanged
+        ' CheckedChanged can fire while the form is still being set up, so the redraw waits until
+        ' the form is shown.
+        If Me.Visible = True Then
+            If Align_Left.Checked = True Then
+                CaptionTXT.TextAlign = HorizontalAlignment.Left
+            Else
+                CaptionTXT.TextAlign = HorizontalAlignment.Center
+            End If
+            Timer1.Stop()
+            Timer1.Start()
+        End If
+    End Sub
+
+    Private Sub FileToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileToolStripMenuItem1.Click
+        ' The menu item reuses the Browse button's handler, so both paths stay identical.
+        Browse_Button.PerformClick()
+    End Sub
+
+End Class
