@@ -1,0 +1,14 @@
+Public NotInheritable Class AboutBox1
+
+    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The product name and version come from the assembly, which the project file sets.
+        Me.Text = "About " & My.Application.Info.ProductName
+        Me.LabelProductName.Text = My.Application.Info.ProductName
+        Me.LabelVersion.Text = "Version " & My.Application.Info.Version.ToString(2)
+    End Sub
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        Me.Close()
+    End Sub
+
+End Class

@@ -1,0 +1,45 @@
+' Stand-in for the i00SpellCheck library: only the members the program calls. It hands the
+' checking on to WeCantSpell.Hunspell with Debian's hunspell-en-us dictionary and marks the
+' unknown words beside the control with an ErrorProvider.
+Imports WeCantSpell.Hunspell
+
+Public Module SpellCheckFormExtension
+
+    Private Const DictionaryPath As String = "/usr/share/hunspell/en_US.dic"
+    Private Dictionary As WordList
+    Private ReadOnly Checked As New Dictionary(Of Control, ErrorProvider)
+
+    Public Sub EnableSpellCheck(ByVal control As Control)
+        If Checked.ContainsKey(control) Then Return
+        If Dictionary Is Nothing Then Dictionary = WordList.CreateFromFiles(DictionaryPath)
+        Checked.Add(control, New ErrorProvider())
+        AddHandler control.TextChanged, AddressOf Control_TextChanged
+        Mark(control)
+    End Sub
+
+    Public Sub DisableSpellCheck(ByVal control As Control)
+        If Not Checked.ContainsKey(control) Then Return
+        RemoveHandler control.TextChanged, AddressOf Control_TextChanged
+        Checked(control).SetError(control, "")
+        Checked(control).Dispose()
+        Checked.Remove(control)
+    End Sub
+
+    Private Sub Control_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Mark(DirectCast(sender, Control))
+    End Sub
+
+    Private Sub Mark(ByVal control As Control)
+        Dim unknown As New List(Of String)
+        For Each word As Match In Regex.Matches(control.Text, "[\p{L}']+")
+            Dim text = word.Value.Trim("'"c)
+            If text <> "" AndAlso Not Dictionary.Check(text) AndAlso Not unknown.Contains(text) Then unknown.Add(text)
+        Next
+        If unknown.Count = 0 Then
+            Checked(control).SetError(control, "")
+        Else
+            Checked(control).SetError(control, "Not in the dictionary: " & String.Join(", ", unknown))
+        End If
+    End Sub
+
+End Module
