@@ -51,6 +51,107 @@ Partial Public Class Photo_Caption
         Timer1.Start()
     End Sub
 
+    ''' <summary>
+    ''' Draws the preview: the photo that Current_File names with the caption on it, or in a band
+    ''' below it when Radiobottom is checked. Original_Image then holds the picture that Save
+    ''' Image writes.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Timer1.Stop()
+        If Current_File Is Nothing Then Exit Sub
+        ' The photo is copied out of the stream, so the file is not left locked.
+        Dim photo As Bitmap
+        Using Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = Image.FromStream(Image_Stream)
+            photo = New Bitmap(source)
+        End Using
+        If CaptionTXT.Text = "" Then
+            Original_Image.Image = photo
+            Exit Sub
+        End If
+
+        Dim style = FontStyle.Regular
+        If Bold_Check.Checked = True Then style = style Or FontStyle.Bold
+        If Italic_Check.Checked = True Then style = style Or FontStyle.Italic
+        If Underline_Check.Checked = True Then style = style Or FontStyle.Underline
+        If Strikeout_check.Checked = True Then style = style Or FontStyle.Strikeout
+        Dim Caption_Font = New Font(FontComboBox.Text, CSng(Font_Size.Text), style)
+        Dim format = New StringFormat()
+        If Align_Left.Checked = True Then
+            format.Alignment = StringAlignment.Near
+        Else
+            format.Alignment = StringAlignment.Center
+        End If
+
+        ' Each line of the caption wraps within the photo's width less the left and right margins,
+        ' and NumericUpDown4 adds its pixels between the lines.
+        Dim left As Integer = CInt(Margin_left.Text)
+        Dim wrap_width As Integer = photo.Width - left - CInt(Margin_Right.Text)
+        Dim lines = CaptionTXT.Lines
+        Dim line_heights(lines.Length - 1) As Single
+        Dim caption_height As Single = CSng(NumericUpDown4.Value) * (lines.Length - 1)
+        Using measure = Graphics.FromImage(photo)
+            For i = 0 To lines.Length - 1
+                ' An empty line is measured as a space, so it keeps its height.
+                line_heights(i) = measure.MeasureString(If(lines(i) = "", " ", lines(i)), Caption_Font, wrap_width, format).Height
+                caption_height = caption_height + line_heights(i)
+            Next
+        End Using
+
+        ' On Bottom the caption starts Margin_top below the photo's bottom edge, in a band of the
+        ' background colour; a negative margin moves it up onto the photo.
+        Dim top As Integer = CInt(Margin_top.Text)
+        Dim captioned As Bitmap
+        If Radiobottom.Checked = True Then
+            captioned = New Bitmap(photo.Width, Math.Max(photo.Height, photo.Height + top + CInt(caption_height) + CInt(Margin_Botton.Text)))
+            top = top + photo.Height
+        Else
+            captioned = New Bitmap(photo.Width, photo.Height)
+        End If
+        Using g = Graphics.FromImage(captioned), back = New SolidBrush(BackGround_Color.BackColor), fore = New SolidBrush(Font_Color.BackColor)
+            g.Clear(BackGround_Color.BackColor)
+            g.DrawImage(photo, 0, 0, photo.Width, photo.Height)
+            If RadioTop.Checked = True Then g.FillRectangle(back, left, top, wrap_width, caption_height)
+            Dim y As Single = top
+            For i = 0 To lines.Length - 1
+                g.DrawString(lines(i), Caption_Font, fore, New RectangleF(left, y, wrap_width, line_heights(i)), format)
+                y = y + line_heights(i) + CSng(NumericUpDown4.Value)
+            Next
+        End Using
+        photo.Dispose()
+        Original_Image.Image = captioned
+    End Sub
+
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
+        Margin_top.Text = NumericUpDown1.Value
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    Private Sub NumericUpDown2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
+        Margin_Botton.Text = NumericUpDown2.Value
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    Private Sub NumericUpDown3_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown3.ValueChanged
+        Margin_left.Text = NumericUpDown3.Value
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    Private Sub NumericUpDown5_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown5.ValueChanged
+        Font_Size.Text = NumericUpDown5.Value
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
+    ' The line spacing, the font style, the caption's place and the photo's size are read by the
+    ' Tick itself, so a change only restarts Timer1.
+    Private Sub Caption_Option_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown4.ValueChanged, Bold_Check.CheckedChanged, Italic_Check.CheckedChanged, Underline_Check.CheckedChanged, Strikeout_check.CheckedChanged, RadioTop.CheckedChanged, Radiobottom.CheckedChanged, imagew.TextChanged, imageh.TextChanged
+        Timer1.Stop()
+        Timer1.Start()
+    End Sub
+
     Private Sub Font_Color_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Font_Color.Click
         ColorDialog1.ShowDialog()
         Font_Color.BackColor = ColorDialog1.Color
