@@ -285,7 +285,7 @@ Partial Public Class Photo_Caption
         ' already shown. C:\Pics\a.jpg gives C:\Pics\tempa.jpg.
         probe_filename = Path.GetFileName(Image_Name.Text)
         probedir = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = probedir & "\" & "temp" & probe_filename
+        TempSave.Text = Path.Combine(probedir, "temp" & probe_filename)
         lastsaved.Text = Image_Name.Text
 
         ' Stepping up and back raises ValueChanged even when the value is already 0, where the
@@ -406,6 +406,11 @@ Partial Public Class Photo_Caption
             Timer1.Stop()
             Timer1.Start()
         End If
+    End Sub
+
+    Private Sub UseImgDesc_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UseImgDesc.CheckedChanged
+        ' The open and step handlers do the same when the box is already ticked.
+        If UseImgDesc.Checked = True Then CaptionTXT.Text = Meta_Image_description.Text
     End Sub
 
     Private Sub FileToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileToolStripMenuItem1.Click

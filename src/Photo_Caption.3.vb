@@ -50,7 +50,7 @@ Partial Public Class Photo_Caption
                 ' For a folder other than a drive root, a separator is added. For example
                 ' "D:\Pics" and "a.jpg" give "D:\Pics\a.jpg", while "C:\" and "a.jpg" give
                 ' "C:\a.jpg".
-                Current_File = Folder_name.Text & "\" & ListBox1.Items(0)
+                Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(0))
             End If
             fs = New FileStream(Current_File, FileMode.Open, FileAccess.Read) 'Open the file using Filestream.
             Original_Image.Image = System.Drawing.Image.FromStream(fs) 'Extract the image using filestream.
@@ -103,7 +103,7 @@ Partial Public Class Photo_Caption
         ' holds. Example: "D:\Pics\a.jpg" gives "D:\Pics\tempa.jpg".
         a1 = Path.GetFileName(Image_Name.Text)
         a2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = a2 & "\" & "temp" & a1
+        TempSave.Text = Path.Combine(a2, "temp" & a1)
         NumericUpDown1.UpButton()
         NumericUpDown1.DownButton()
         ' Setting Value outside Minimum..Maximum throws ArgumentOutOfRangeException, so 0 must
@@ -136,7 +136,7 @@ Partial Public Class Photo_Caption
             List_Index = List_Index + 1
 
             numID.Text = CStr(List_Index)
-            Current_File = (Folder_name.Text & "\" & ListBox1.Items(List_Index))
+            Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(List_Index))
             ImageNumber.Text = CDbl(numID.Text) + 1
 
             f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
@@ -157,7 +157,7 @@ Partial Public Class Photo_Caption
         End If
         A1 = Path.GetFileName(Image_Name.Text)
         A2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = A2 & "\" & "temp" & A1
+        TempSave.Text = Path.Combine(A2, "temp" & A1)
 
         NumericUpDown1.Value = 0
         NumericUpDown2.Value = 0
@@ -180,7 +180,7 @@ Partial Public Class Photo_Caption
             List_Index = List_Index - 1
             numID.Text = CStr(List_Index)
             ImageNumber.Text = CDbl(numID.Text) + 1
-            Current_File = (Folder_name.Text & "\" & ListBox1.Items(List_Index))
+            Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(List_Index))
             f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
             Original_Image.Image = System.Drawing.Image.FromStream(f1)
             f1.Close()
@@ -199,7 +199,7 @@ Partial Public Class Photo_Caption
         End If
         A1 = Path.GetFileName(Image_Name.Text)
         A2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = A2 & "\" & "temp" & A1
+        TempSave.Text = Path.Combine(A2, "temp" & A1)
         NumericUpDown1.Value = 0
         NumericUpDown2.Value = 0
         NumericUpDown3.Value = 0
@@ -217,7 +217,7 @@ Partial Public Class Photo_Caption
         ImageNumber.Text = CDbl(numID.Text) + 1
         ' This needs at least one listed image, because Items(0) throws on an empty list. The
         ' button only becomes visible once a folder with images has been loaded.
-        Current_File = (Folder_name.Text & "\" & ListBox1.Items(0))
+        Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(0))
         f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
         Original_Image.Image = System.Drawing.Image.FromStream(f1)
         f1.Close()
@@ -236,7 +236,7 @@ Partial Public Class Photo_Caption
         End If
         A1 = Path.GetFileName(Image_Name.Text)
         A2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = A2 & "\" & "temp" & A1
+        TempSave.Text = Path.Combine(A2, "temp" & A1)
         NumericUpDown1.Value = 0
         NumericUpDown2.Value = 0
         NumericUpDown3.Value = 0
@@ -454,9 +454,9 @@ Partial Public Class Photo_Caption
         Exif_List.ResetText()
         ' FileShare.Read lets other readers open the file while its metadata is read here.
         Dim imageStream As Stream = New FileStream(imagePath.Trim(), FileMode.Open, FileAccess.Read, FileShare.Read)
-        ' The two False arguments skip embedded colour management and full image-data validation,
-        ' so the property items are read without checking the whole picture.
-        Dim img As Image = Image.FromStream(imageStream, False, False)
+        ' The property items are read from the file itself: an image read from a stream carries
+        ' none under libgdiplus.
+        Dim img As Image = Image.FromFile(imagePath.Trim())
         For T1 = 0 To img.PropertyIdList.Length - 1 ' For each image property
 
             theProperty = img.GetPropertyItem(img.PropertyIdList(T1))

@@ -409,7 +409,7 @@ Partial Public Class Photo_Caption
         ' The temporary file sits in the same folder with a "PCC" prefix. For example,
         ' C:\Pics\a.jpg becomes C:\Pics\PCCa.jpg. An existing file with that name would be
         ' overwritten.
-        newfullpath = Directory & "\PCC" & newfile
+        newfullpath = Path.Combine(Directory, "PCC" & newfile)
 
         ' The Bitmap keeps the source file locked until it is disposed, so the new copy is saved
         ' under a temporary name and the Kill and Rename only run after this Using block has
@@ -472,7 +472,7 @@ Partial Public Class Photo_Caption
         newfile = Path.GetFileName(Current_File)
         ' The temporary copy is written next to Current_File with a "#" prefix. For example,
         ' C:\Pics\a.jpg becomes C:\Pics\#a.jpg.
-        newfullpath = Directory & "\#" & newfile
+        newfullpath = Path.Combine(Directory, "#" & newfile)
 
         ' This has the same load, copy and rename shape as the ImageDescription save, writing the
         ' Software tag (0x131) instead.

@@ -1,0 +1,69 @@
+Public Class FolderTests
+
+    ' Three photos of different sizes, so each one is known by its size, and a file of another kind.
+    Private Function OpenFolder(ByVal form As Photo_Caption) As String
+        Dim folder = NewFolder()
+        MakePhoto(Path.Combine(folder, "one.jpg"), 120, 80, Color.Red)
+        MakePhoto(Path.Combine(folder, "two.jpg"), 140, 90, Color.Green)
+        MakePhoto(Path.Combine(folder, "three.JPG"), 160, 100, Color.Blue)
+        File.WriteAllText(Path.Combine(folder, "notes.txt"), "not a photo")
+        Answer(folder, AddressOf form.FolderToolStripMenuItem.PerformClick)
+        Return folder
+    End Function
+
+    Private Sub AssertShows(ByVal form As Photo_Caption, ByVal folder As String, ByVal number As Integer)
+        Dim file = Path.Combine(folder, form.ListBox1.Items(number - 1))
+        Dim size = Image.FromFile(file).Size
+        Assert.Equal(file, form.Image_Name.Text)
+        Assert.Equal(number.ToString(), form.ImageNumber.Text)
+        Assert.Equal(size.Width.ToString(), form.Image_Width.Text)
+        Assert.Equal(size.Height.ToString(), form.Image_Height.Text)
+        Assert.Equal(size, form.Original_Image.Image.Size)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningAFolderListsItsPhotosAndShowsTheFirst()
+        Using form = ShowForm()
+            Dim folder = OpenFolder(form)
+            Assert.Equal({"one.jpg", "three.JPG", "two.jpg"}, form.ListBox1.Items.Cast(Of String)().OrderBy(Function(name) name))
+            Assert.Equal("3", form.listc.Text)
+            AssertShows(form, folder, 1)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ForwardBackAndHomeStepThroughTheFolderWithinItsEnds()
+        Using form = ShowForm()
+            Dim folder = OpenFolder(form)
+            form.ForwardBtn.PerformClick()
+            AssertShows(form, folder, 2)
+            form.ForwardBtn.PerformClick()
+            form.ForwardBtn.PerformClick()
+            AssertShows(form, folder, 3)
+            form.BackBtn.PerformClick()
+            AssertShows(form, folder, 2)
+            form.BackBtn.PerformClick()
+            form.BackBtn.PerformClick()
+            AssertShows(form, folder, 1)
+            form.ForwardBtn.PerformClick()
+            form.HomeBtn.PerformClick()
+            AssertShows(form, folder, 1)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheDescriptionBoxPutsThePhotosDescriptionIntoTheCaption()
+        Using form = ShowForm()
+            OpenPhoto(form, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "described.jpg"))
+            form.UseImgDesc.Checked = True
+            ' The tag's string keeps its terminating zero byte, as Convert_Property_Value says.
+            Assert.Equal("Harbour at dawn", form.CaptionTXT.Text.TrimEnd(ChrW(0)))
+        End Using
+        Using form = ShowForm()
+            OpenPhoto(form, MakePhoto(Path.Combine(NewFolder(), "plain.jpg"), 100, 60, Color.Gray))
+            form.UseImgDesc.Checked = True
+            Assert.Equal("", form.CaptionTXT.Text)
+        End Using
+    End Sub
+
+End Class
