@@ -413,6 +413,28 @@ Partial Public Class Photo_Caption
         If UseImgDesc.Checked = True Then CaptionTXT.Text = Meta_Image_description.Text
     End Sub
 
+    Private Sub SaveImgDesc_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveImgDesc.CheckedChanged
+        ' Saving the description alone is only offered while the caption is to become the description.
+        saveimdesonly.Enabled = SaveImgDesc.Checked
+        If SaveImgDesc.Checked = False Then saveimdesonly.Checked = False
+    End Sub
+
+    Private Sub saveimdesonly_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles saveimdesonly.CheckedChanged
+        If saveimdesonly.Checked = True Then
+            Create_Caption.Text = "Update Image Description"
+        Else
+            Create_Caption.Text = "Save Image"
+        End If
+    End Sub
+
+    Private Sub attachbtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles attachbtn.Click
+        ' The captioned picture becomes the temp copy, and the next caption is drawn on it.
+        ' Create_Caption_Click removes the copy after a real save.
+        Original_Image.Image.Save(TempSave.Text, ImageFormat.Jpeg)
+        Current_File = TempSave.Text
+        CaptionTXT.Text = ""
+    End Sub
+
     Private Sub FileToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileToolStripMenuItem1.Click
         ' The menu item reuses the Browse button's handler, so both paths stay identical.
         Browse_Button.PerformClick()
