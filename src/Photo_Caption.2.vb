@@ -367,6 +367,19 @@ Partial Public Class Photo_Caption
         Cursor = Cursors.Default
     End Sub
 
+    Private Sub Original_Image_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Original_Image.MouseHover
+        ' The form's own hover handler sets the cursor back to Default.
+        Cursor = Cursors.Hand
+    End Sub
+
+    Private Sub Splchk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Splchk.CheckedChanged
+        If Splchk.Checked = True Then
+            i00SpellCheck.SpellCheckFormExtension.EnableSpellCheck(Me.CaptionTXT)
+        Else
+            i00SpellCheck.SpellCheckFormExtension.DisableSpellCheck(Me.CaptionTXT)
+        End If
+    End Sub
+
     ''' <summary>
     ''' Radiobottom starts disabled here and is enabled once an image is opened.
     ''' </summary>

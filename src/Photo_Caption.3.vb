@@ -16,6 +16,25 @@ Partial Public Class Photo_Caption
     Private Sub AboutUsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutUsToolStripMenuItem.Click
         AboutBox1.Show()
     End Sub
+    Private Sub DonateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DonateToolStripMenuItem.Click
+        ' The page's address is the DonateUrl setting; a relative one names a file beside the program.
+        Dim page = New Uri(New Uri(Application.StartupPath & Path.DirectorySeparatorChar), ConfigurationManager.AppSettings("DonateUrl"))
+        Open_With_Desktop(page.AbsoluteUri)
+    End Sub
+    Private Sub Open_imagebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Open_imagebtn.Click
+        Open_With_Desktop(Current_File)
+    End Sub
+    ''' <summary>
+    ''' Hands a file or an address to the program the desktop associates with it. Mono no longer
+    ''' passes a document on to xdg-open itself, so on Unix xdg-open is started with it.
+    ''' </summary>
+    Private Sub Open_With_Desktop(ByVal target As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", ControlChars.Quote & target & ControlChars.Quote)
+        Else
+            Process.Start(target)
+        End If
+    End Sub
     Private Sub FolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FolderToolStripMenuItem.Click
         Dim fd As FolderBrowserDialog = New FolderBrowserDialog()
         Dim A As String
