@@ -31,12 +31,24 @@ Friend Module FormHelpers
         Return file
     End Function
 
-    ''' <summary>Answers the next file or folder dialog with the path, then runs the action that opens it.</summary>
+    ''' <summary>The text of the last message box that Answer closed.</summary>
+    Friend LastMessage As String
+
+    ''' <summary>
+    ''' Answers the next file or folder dialog with the path, or closes the next message box,
+    ''' while the action that opens it runs.
+    ''' </summary>
     Sub Answer(ByVal answerPath As String, ByVal opener As Action)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
                 For Each open As Form In Application.OpenForms
+                    If open.GetType().Name = "MessageBoxForm" Then
+                        timer.Stop()
+                        LastMessage = CStr(Field(open, "msgbox_text"))
+                        open.Close()
+                        Exit For
+                    End If
                     If open.GetType().Name <> "DialogForm" Then Continue For
                     timer.Stop()
                     ' Mono's dialogs are forms that know their dialog; the answer goes in where a

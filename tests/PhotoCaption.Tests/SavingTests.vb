@@ -56,4 +56,20 @@ Public Class SavingTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UpdateImageDescriptionSavesNoPictureAndConfirmsTheCaption()
+        Dim folder = NewFolder()
+        Dim photo = Path.Combine(folder, "described.jpg")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "described.jpg"), photo)
+        Using form = ShowForm()
+            OpenPhoto(form, photo)
+            form.CaptionTXT.Text = "Boats in the harbour"
+            form.SaveImgDesc.Checked = True
+            form.saveimdesonly.Checked = True
+            Answer(Nothing, AddressOf form.Create_Caption.PerformClick)
+            Assert.Equal("Meta Image Description Tag is Update with this Text: Boats in the harbour", LastMessage)
+            Assert.Equal({photo}, Directory.GetFiles(folder))
+        End Using
+    End Sub
+
 End Class

@@ -1,4 +1,4 @@
-Public Class FolderTests
+Public Class OpeningTests
 
     ' Three photos of different sizes, so each one is known by its size, and a file of another kind.
     Private Function OpenFolder(ByVal form As Photo_Caption) As String
@@ -19,6 +19,22 @@ Public Class FolderTests
         Assert.Equal(size.Width.ToString(), form.Image_Width.Text)
         Assert.Equal(size.Height.ToString(), form.Image_Height.Text)
         Assert.Equal(size, form.Original_Image.Image.Size)
+    End Sub
+
+    <Fact>
+    Public Sub OpenFileShowsThePhotoSetsTheFontSizeFromItsWidthAndEnablesTheCaption()
+        Using form = ShowForm()
+            Dim photo = MakePhoto(Path.Combine(NewFolder(), "wide.jpg"), 1200, 100, Color.Gray)
+            OpenPhoto(form, photo)
+            Assert.Equal(photo, form.Image_Name.Text)
+            Assert.Equal("1200", form.Image_Width.Text)
+            Assert.Equal("100", form.Image_Height.Text)
+            Assert.Equal(New Size(1200, 100), form.Original_Image.Image.Size)
+            ' Wider than 1000 and not than 2000: the later size rules overwrite the earlier ones.
+            Assert.Equal("28", form.Font_Size.Text)
+            Assert.Equal(28D, form.NumericUpDown5.Value)
+            Assert.True(form.CaptionTXT.Enabled)
+        End Using
     End Sub
 
     <Fact>
