@@ -118,6 +118,8 @@ Partial Public Class Photo_Caption
             Next
         End Using
         photo.Dispose()
+        Caption_Font.Dispose()
+        format.Dispose()
         Original_Image.Image = captioned
     End Sub
 

@@ -13,7 +13,10 @@ Public Class OpeningTests
 
     Private Sub AssertShows(ByVal form As Photo_Caption, ByVal folder As String, ByVal number As Integer)
         Dim file = Path.Combine(folder, form.ListBox1.Items(number - 1))
-        Dim size = Image.FromFile(file).Size
+        Dim size As Size
+        Using photo = Image.FromFile(file)
+            size = photo.Size
+        End Using
         Assert.Equal(file, form.Image_Name.Text)
         Assert.Equal(number.ToString(), form.ImageNumber.Text)
         Assert.Equal(size.Width.ToString(), form.Image_Width.Text)

@@ -2,9 +2,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub LoadFillsTheFontListAndLabelsTheSaveButton()
-        Using form As New Photo_Caption()
-            form.Show()
-            Application.DoEvents()
+        Using form = ShowForm()
             Assert.NotEmpty(form.FontComboBox.Items)
             Assert.Equal("Save Image", form.Create_Caption.Text)
         End Using
@@ -12,8 +10,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub AboutUsShowsTheProductAndVersionAndOkClosesIt()
-        Using form As New Photo_Caption()
-            form.Show()
+        Using form = ShowForm()
             form.AboutUsToolStripMenuItem.PerformClick()
             Application.DoEvents()
             Dim about = Application.OpenForms.OfType(Of AboutBox1)().Single()
@@ -27,8 +24,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub HelpNamesTheHelpFileThatTheBuildShipsBesideTheProgram()
-        Using form As New Photo_Caption()
-            form.Show()
+        Using form = ShowForm()
             Assert.Equal("Photo Caption Creator.chm", Path.GetFileName(form.HelpProvider1.HelpNamespace))
             Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Photo Caption Creator.chm")))
         End Using
