@@ -1,18 +1,22 @@
 ' Stand-in for the i00SpellCheck library: only the members the program calls. It hands the
-' checking on to WeCantSpell.Hunspell with Debian's hunspell-en-us dictionary and marks the
-' unknown words beside the control with an ErrorProvider.
+' checking on to WeCantSpell.Hunspell with Debian's hunspell-en-us dictionary and marks
+' unknown words with a red mark in the control's top-right corner, whose tooltip names them.
 Imports WeCantSpell.Hunspell
 
 Public Module SpellCheckFormExtension
 
     Private Const DictionaryPath As String = "/usr/share/hunspell/en_US.dic"
     Private Dictionary As WordList
-    Private ReadOnly Checked As New Dictionary(Of Control, ErrorProvider)
+    Private ReadOnly Checked As New Dictionary(Of Control, Label)
+    Private ReadOnly Tips As New ToolTip With {.ShowAlways = True}
 
     Public Sub EnableSpellCheck(ByVal control As Control)
         If Checked.ContainsKey(control) Then Return
         If Dictionary Is Nothing Then Dictionary = WordList.CreateFromFiles(DictionaryPath)
-        Checked.Add(control, New ErrorProvider())
+        Dim spellMark As New Label With {.Text = "!", .ForeColor = Color.White, .BackColor = Color.Red,
+            .Size = New Size(16, 16), .TextAlign = ContentAlignment.MiddleCenter, .Visible = False}
+        control.Controls.Add(spellMark)
+        Checked.Add(control, spellMark)
         AddHandler control.TextChanged, AddressOf Control_TextChanged
         Mark(control)
     End Sub
@@ -20,7 +24,6 @@ Public Module SpellCheckFormExtension
     Public Sub DisableSpellCheck(ByVal control As Control)
         If Not Checked.ContainsKey(control) Then Return
         RemoveHandler control.TextChanged, AddressOf Control_TextChanged
-        Checked(control).SetError(control, "")
         Checked(control).Dispose()
         Checked.Remove(control)
     End Sub
@@ -35,11 +38,10 @@ Public Module SpellCheckFormExtension
             Dim text = word.Value.Trim("'"c)
             If text <> "" AndAlso Not Dictionary.Check(text) AndAlso Not unknown.Contains(text) Then unknown.Add(text)
         Next
-        If unknown.Count = 0 Then
-            Checked(control).SetError(control, "")
-        Else
-            Checked(control).SetError(control, "Not in the dictionary: " & String.Join(", ", unknown))
-        End If
+        Dim spellMark = Checked(control)
+        spellMark.Location = New Point(control.ClientSize.Width - spellMark.Width - 2, 2)
+        Tips.SetToolTip(spellMark, "Not in the dictionary: " & String.Join(", ", unknown))
+        spellMark.Visible = unknown.Count > 0
     End Sub
 
 End Module

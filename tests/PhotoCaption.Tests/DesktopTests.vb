@@ -21,9 +21,17 @@ Public Class DesktopTests
         Return File.ReadAllText(record).Trim()
     End Function
 
+    ' The mark must be what lies on top at the caption box's top-right corner, inside the window.
     Private Function SpellMarkShown(ByVal form As Photo_Caption) As Boolean
         Application.DoEvents()
-        Return form.Controls.Cast(Of Control)().Any(Function(c) c.GetType().Name = "ErrorWindow" AndAlso c.Visible)
+        Dim corner = form.CaptionTXT.PointToScreen(New Point(form.CaptionTXT.ClientSize.Width - 8, 8))
+        Dim topmost As Control = form
+        Do
+            Dim child = topmost.GetChildAtPoint(topmost.PointToClient(corner), GetChildAtPointSkip.Invisible)
+            If child Is Nothing Then Exit Do
+            topmost = child
+        Loop
+        Return topmost IsNot form.CaptionTXT
     End Function
 
     <Fact>
