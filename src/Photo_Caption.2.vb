@@ -202,13 +202,6 @@ Partial Public Class Photo_Caption
     End Sub
 
     Private Sub Browse_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Browse_Button.Click
-        ImageNumber.Visible = False
-        BackBtn.Visible = False
-        ForwardBtn.Visible = False
-        HomeBtn.Visible = False
-        oflabel.Visible = False
-        listc.Visible = False
-        ListBox1.Items.Clear()
         Dim PicDialog = New OpenFileDialog
         PicDialog.InitialDirectory = Application.StartupPath
         PicDialog.Filter = "jpeg files (*.jpg)|*.jpg|All files (*.Jpg)|*.JPG"
@@ -218,15 +211,22 @@ Partial Public Class Photo_Caption
         Dim probe_filename As String
         Dim probedir As String
         If PicDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' A cancelled dialog keeps the folder that is being stepped through.
+            ImageNumber.Visible = False
+            BackBtn.Visible = False
+            ForwardBtn.Visible = False
+            HomeBtn.Visible = False
+            oflabel.Visible = False
+            listc.Visible = False
+            ListBox1.Items.Clear()
             'Read the contents of the file into a stream
             Current_File = PicDialog.FileName.ToString()
             ListBox1.Items.Add(Path.GetFileName(Current_File))
-            Dim Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
-            'Set the picture box to the stream that was read
-            Original_Image.Image = Bitmap.FromStream(Image_Stream)
-
-            'close the stream
-            Image_Stream.Close()
+            'Set the picture box to a copy of the image read from the stream; the copy needs no
+            'open stream, and the stream is closed even when the file is no picture
+            Using Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = Bitmap.FromStream(Image_Stream)
+                Original_Image.Image = New Bitmap(source)
+            End Using
             Image_Name.Visible = True
 
             Dim image As Image

@@ -41,12 +41,10 @@ Partial Public Class Photo_Caption
         Dim a1 As String
         Dim a2 As String
         Dim A3 As System.Drawing.Image
-        Dim fs As FileStream
         Dim filePath As String
-        ' The list is cleared before the dialog opens. If the dialog is cancelled the list stays
-        ' empty, while Folder_name and the shown image keep their old values.
-        ListBox1.Items.Clear()
+        ' A cancelled dialog leaves the list, Folder_name and the shown image as they were.
         If fd.ShowDialog() = DialogResult.OK Then
+            ListBox1.Items.Clear()
             Folder_name.Text = fd.SelectedPath
             Dim fileNames As String() = Directory.GetFiles(fd.SelectedPath)
             For Each filePath In fileNames
@@ -60,6 +58,8 @@ Partial Public Class Photo_Caption
                     ListBox1.Items.Add(Path.GetFileName(filePath))
                 End If
             Next
+        Else
+            Exit Sub
         End If
         If ListBox1.Items.Count > 0 Then 'Make sure that the ListBox1.Items.Count is more than 0 before do  the follwing steps.
             listc.Text = ListBox1.Items.Count 'Assign the ListBox1.Items.Count to the listc.
@@ -71,9 +71,10 @@ Partial Public Class Photo_Caption
                 ' "C:\a.jpg".
                 Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(0))
             End If
-            fs = New FileStream(Current_File, FileMode.Open, FileAccess.Read) 'Open the file using Filestream.
-            Original_Image.Image = System.Drawing.Image.FromStream(fs) 'Extract the image using filestream.
-            fs.Close() 'close the filestream
+            ' The picture box gets a copy of the image, which needs the stream no longer once it is closed.
+            Using fs = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(fs)
+                Original_Image.Image = New Bitmap(source)
+            End Using
             Image_Name.Text = Current_File
             ' This second Image is opened only to read the pixel size. It is disposed right after
             ' because Image.FromFile keeps the file locked until disposal.
@@ -116,7 +117,9 @@ Partial Public Class Photo_Caption
             If UseImgDesc.Checked = True Then
                 CaptionTXT.Text = Meta_Image_description.Text
             End If
-
+        Else
+            ' A folder with no photos: the steps through the list it emptied are hidden.
+            ImageNumber.Visible = False : BackBtn.Visible = False : ForwardBtn.Visible = False : HomeBtn.Visible = False : oflabel.Visible = False : listc.Visible = False
         End If
         ' This runs even when no image was loaded, and then uses whatever Image_Name already
         ' holds. Example: "D:\Pics\a.jpg" gives "D:\Pics\tempa.jpg".
@@ -137,7 +140,6 @@ Partial Public Class Photo_Caption
         Dim list_count As Long
         Dim List_Index As Long
         Dim Nextimageload As System.Drawing.Image
-        Dim f1 As FileStream
         Dim A1 As String
         Dim A2 As String
         CaptionTXT.Text = ""
@@ -158,9 +160,9 @@ Partial Public Class Photo_Caption
             Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(List_Index))
             ImageNumber.Text = CDbl(numID.Text) + 1
 
-            f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
-            Original_Image.Image = System.Drawing.Image.FromStream(f1)
-            f1.Close()
+            Using f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(f1)
+                Original_Image.Image = New Bitmap(source)
+            End Using
             Image_Name.Text = Current_File
             Nextimageload = System.Drawing.Image.FromFile(Current_File)
             Image_Width.Text = Nextimageload.Size.Width
@@ -187,7 +189,6 @@ Partial Public Class Photo_Caption
     Private Sub BackBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackBtn.Click
         Dim List_Index As Long
         Dim Nextimageload As System.Drawing.Image
-        Dim f1 As FileStream
         Dim A1 As String
         Dim A2 As String
 
@@ -200,9 +201,9 @@ Partial Public Class Photo_Caption
             numID.Text = CStr(List_Index)
             ImageNumber.Text = CDbl(numID.Text) + 1
             Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(List_Index))
-            f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
-            Original_Image.Image = System.Drawing.Image.FromStream(f1)
-            f1.Close()
+            Using f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(f1)
+                Original_Image.Image = New Bitmap(source)
+            End Using
             Image_Name.Text = Current_File
             Nextimageload = System.Drawing.Image.FromFile(Current_File)
             Image_Width.Text = Nextimageload.Size.Width
@@ -227,7 +228,6 @@ Partial Public Class Photo_Caption
     End Sub
     Private Sub HomeBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomeBtn.Click
         Dim Nextimageload As System.Drawing.Image
-        Dim f1 As FileStream
         Dim A1 As String
         Dim A2 As String
 
@@ -237,9 +237,9 @@ Partial Public Class Photo_Caption
         ' This needs at least one listed image, because Items(0) throws on an empty list. The
         ' button only becomes visible once a folder with images has been loaded.
         Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(0))
-        f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read)
-        Original_Image.Image = System.Drawing.Image.FromStream(f1)
-        f1.Close()
+        Using f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(f1)
+            Original_Image.Image = New Bitmap(source)
+        End Using
         Image_Name.Text = Current_File
         Nextimageload = System.Drawing.Image.FromFile(Current_File)
         Image_Width.Text = Nextimageload.Size.Width
@@ -471,6 +471,8 @@ Partial Public Class Photo_Caption
         Dim exifValue As Byte()
 
         Exif_List.ResetText()
+        ' A photo without a description must not keep the previous photo's.
+        Meta_Image_description.Text = ""
         ' FileShare.Read lets other readers open the file while its metadata is read here.
         Dim imageStream As Stream = New FileStream(imagePath.Trim(), FileMode.Open, FileAccess.Read, FileShare.Read)
         ' The property items are read from the file itself: an image read from a stream carries

@@ -35,8 +35,8 @@ Friend Module FormHelpers
     Friend LastMessage As String
 
     ''' <summary>
-    ''' Answers the next file or folder dialog with the path, or closes the next message box,
-    ''' while the action that opens it runs.
+    ''' Answers the next file or folder dialog with the path (cancels it for Nothing), or closes
+    ''' the next message box, while the action that opens it runs.
     ''' </summary>
     Sub Answer(ByVal answerPath As String, ByVal opener As Action)
         Dim timer As New Timer With {.Interval = 100}
@@ -54,7 +54,9 @@ Friend Module FormHelpers
                     ' Mono's dialogs are forms that know their dialog; the answer goes in where a
                     ' user types or picks it, then the dialog's own OK button is pressed.
                     Dim dialog = Field(open, "owner")
-                    If TypeOf dialog Is FolderBrowserDialog Then
+                    If answerPath Is Nothing Then
+                        DirectCast(Field(dialog, "cancelButton"), Button).PerformClick()
+                    ElseIf TypeOf dialog Is FolderBrowserDialog Then
                         DirectCast(dialog, FolderBrowserDialog).SelectedPath = answerPath
                         DirectCast(Field(dialog, "okButton"), Button).PerformClick()
                     Else

@@ -71,6 +71,21 @@ Public Class OpeningTests
     End Sub
 
     <Fact>
+    Public Sub ACancelledFolderDialogKeepsTheFolderAndAFolderWithNoPhotosHidesTheSteps()
+        Using form = ShowForm()
+            Dim folder = OpenFolder(form)
+            form.ForwardBtn.PerformClick()
+            Answer(Nothing, AddressOf form.FolderToolStripMenuItem.PerformClick)
+            AssertShows(form, folder, 2)
+            form.HomeBtn.PerformClick()
+            AssertShows(form, folder, 1)
+            Answer(NewFolder(), AddressOf form.FolderToolStripMenuItem.PerformClick)
+            Assert.False(form.HomeBtn.Visible)
+            Assert.False(form.BackBtn.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheDescriptionBoxPutsThePhotosDescriptionIntoTheCaption()
         Using form = ShowForm()
             OpenPhoto(form, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "described.jpg"))
