@@ -417,8 +417,9 @@ Partial Public Class Photo_Caption
         Using loadedImage As Bitmap = New Bitmap(lastsaved.Text)
             Using graphicsImage As Graphics = Graphics.FromImage(Original_Image.Image)
             End Using
-            ' Get a PropertyItem (actually, the first one I found).
-            Dim propItem As PropertyItem = loadedImage.PropertyItems(0)
+            ' A new PropertyItem, made through its non-public constructor, since a photo may hold
+            ' no item at all to reuse.
+            Dim propItem As PropertyItem = CType(Activator.CreateInstance(GetType(PropertyItem), True), PropertyItem)
 
             ' Change the PropertyItem to ImageDescription
             propItem.Id = &H10E
@@ -479,8 +480,9 @@ Partial Public Class Photo_Caption
         Using loadedImage As Bitmap = New Bitmap(Current_File)
             Using graphicsImage As Graphics = Graphics.FromImage(loadedImage)
             End Using
-            ' Get a PropertyItem (actually, the first one I found).
-            Dim propItem As PropertyItem = loadedImage.PropertyItems(0)
+            ' A new PropertyItem, made through its non-public constructor, since a photo may hold
+            ' no item at all to reuse.
+            Dim propItem As PropertyItem = CType(Activator.CreateInstance(GetType(PropertyItem), True), PropertyItem)
 
             ' Change the PropertyItem to Software
             propItem.Id = &H131
@@ -510,8 +512,8 @@ Partial Public Class Photo_Caption
 
         ' The delete and rename run after the Using block, once the Bitmap has released its lock
         ' on the file.
-        Kill(lastsaved.Text)
-        Rename(newfullpath, lastsaved.Text)
+        Kill(Current_File)
+        Rename(newfullpath, Current_File)
 
     End Sub
 

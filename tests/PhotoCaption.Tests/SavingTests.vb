@@ -38,6 +38,10 @@ Public Class SavingTests
                 Assert.Equal(form.Original_Image.Image.Size, written.Size)
             End Using
             Assert.False(File.Exists(form.TempSave.Text))
+            ' The caption as description of a saved photo that has no tags at all.
+            form.SaveImgDesc.Checked = True
+            Answer(Path.Combine(folder, "tagged.jpg"), AddressOf form.Create_Caption.PerformClick)
+            Assert.Equal({"field.jpg", "saved.jpg", "tagged.jpg"}, Directory.GetFiles(folder).Select(Function(name) Path.GetFileName(name)).OrderBy(Function(name) name))
         End Using
     End Sub
 
