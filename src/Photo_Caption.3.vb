@@ -533,15 +533,15 @@ Partial Public Class Photo_Caption
                 ' The bytes are converted as they are, so any terminating zero byte stays in the
                 ' string.
                 ValueString = Encoding.ASCII.GetString(value)
-            Case 3 ' short
+            Case 3 ' unsigned short
                 ' Only the first value is decoded. For items with a count above one, the remaining
                 ' bytes are ignored.
-                ValueString = (BitConverter.ToInt16(value, 0)).ToString()
+                ValueString = (BitConverter.ToUInt16(value, 0)).ToString()
             Case 4 ' long
                 ValueString = (BitConverter.ToInt32(value, 0)).ToString()
             Case 5 ' Rational number each one composed into two longs. The first is the numerator and the second is the denominator. <<
-                ' Only the numerator is shown. A value stored as 1 and 250 displays as "1".
-                ValueString = (BitConverter.ToInt32(value, 0)).ToString()
+                ' A value stored as 1 and 250 displays as "1/250".
+                ValueString = (BitConverter.ToUInt32(value, 0)).ToString() & "/" & (BitConverter.ToUInt32(value, 4)).ToString()
             Case 6 ' signed byte
                 ValueString = (value(0)).ToString()
             Case 7 ' undefined
@@ -549,9 +549,9 @@ Partial Public Class Photo_Caption
             Case 8 ' signed short
                 ValueString = (BitConverter.ToInt16(value, 0)).ToString()
             Case 9 ' signed long
-                ValueString = (BitConverter.ToSingle(value, 0)).ToString()
-            Case 10 ' two longs as a rational nb the first is the numerator and the 2nd is the denominator
-                ValueString = (BitConverter.ToSingle(value, 0)).ToString()
+                ValueString = (BitConverter.ToInt32(value, 0)).ToString()
+            Case 10 ' two signed longs as a rational nb the first is the numerator and the 2nd is the denominator
+                ValueString = (BitConverter.ToInt32(value, 0)).ToString() & "/" & (BitConverter.ToInt32(value, 4)).ToString()
             Case 11 ' Float
                 ValueString = (BitConverter.ToSingle(value, 0)).ToString()
             Case 12 ' Double 64 bit

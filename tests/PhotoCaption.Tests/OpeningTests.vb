@@ -92,6 +92,8 @@ Public Class OpeningTests
             form.UseImgDesc.Checked = True
             ' The tag's string keeps its terminating zero byte, as Convert_Property_Value says.
             Assert.Equal("Harbour at dawn", form.CaptionTXT.Text.TrimEnd(ChrW(0)))
+            ' A signed rational tag shows as numerator and denominator.
+            Assert.Contains("Exposure Bias = -1/3", form.Exif_List.Items.Cast(Of String)())
         End Using
         Using form = ShowForm()
             OpenPhoto(form, MakePhoto(Path.Combine(NewFolder(), "plain.jpg"), 100, 60, Color.Gray))
