@@ -169,6 +169,8 @@ Partial Public Class Photo_Caption
         FontDialog.AllowScriptChange = True
         FontDialog.FontMustExist = True
         FontDialog.ShowApply = True
+        ' The dialog opens with the caption's colour, so accepting it keeps that colour.
+        FontDialog.Color = Font_Color.BackColor
         ' The four tests cover every Bold and Italic combination, so the dialog always opens with
         ' a font set.
         If Bold_Check.Checked = True And Italic_Check.Checked = False Then
@@ -184,14 +186,15 @@ Partial Public Class Photo_Caption
             FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Regular)
         End If
 
-        'calls the dialog box
-        If FontDialog.ShowDialog() = DialogResult.OK Then
+        'calls the dialog box; a cancelled dialog changes nothing
+        If FontDialog.ShowDialog() <> DialogResult.OK Then
+            Return
         End If
         'set the text fonts settings with the users settings
-        If FontDialog.Font.Underline = True Then Underline_Check.Checked = True
-        If FontDialog.Font.Strikeout = True Then Strikeout_check.Checked = True
-        If FontDialog.Font.Bold = True Then Bold_Check.Checked = True
-        If FontDialog.Font.Italic = True Then Italic_Check.Checked = True
+        Underline_Check.Checked = FontDialog.Font.Underline
+        Strikeout_check.Checked = FontDialog.Font.Strikeout
+        Bold_Check.Checked = FontDialog.Font.Bold
+        Italic_Check.Checked = FontDialog.Font.Italic
         FontComboBox.Text = FontDialog.Font.Name
         Font_Size.Text = FontDialog.Font.Size
         Font_Color.BackColor = FontDialog.Color

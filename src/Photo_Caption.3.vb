@@ -266,7 +266,7 @@ Partial Public Class Photo_Caption
         Dim cancel As Boolean = False
         'Here we identify if the user has entered a dot ('.') and this is not
         'the first one to come into the TextBox.
-        If CType(sender, TextBox).Text.IndexOf(".") > 0 And e.KeyChar.Equals("."c) Then
+        If CType(sender, TextBox).Text.IndexOf(".") > -1 And e.KeyChar.Equals("."c) Then
             cancel = True             'We set the flag to cancel the key pressure
         End If
 
@@ -295,7 +295,8 @@ Partial Public Class Photo_Caption
         ' Enter counts as a control character, so it is not suppressed above and reaches this
         ' check.
         If e.KeyChar = ChrW(Keys.Return) Then
-            If Margin_top.Text = "" Then
+            ' An empty box, or a lone "-" or ".", counts as 0.
+            If Not IsNumeric(Margin_top.Text) Then
                 Margin_top.Text = 0
             End If
             A1 = imageh.Text
@@ -320,11 +321,11 @@ Partial Public Class Photo_Caption
         Dim A1 As Integer
         Dim A2 As Integer
         Dim A3 As Integer
-        If Margin_top.Text = "" Then
+        If Not IsNumeric(Margin_top.Text) Then
             Margin_top.Text = 0
         End If
-        ' imageh.Text and Margin_top.Text are converted to Integer implicitly. Text that is not
-        ' numeric, such as "-" alone, throws here.
+        ' imageh.Text and Margin_top.Text are converted to Integer implicitly; a lone "-" or "."
+        ' became 0 above.
         A1 = imageh.Text
         A3 = Margin_top.Text
         A2 = A1 + A3
@@ -416,7 +417,7 @@ Partial Public Class Photo_Caption
 
     End Sub
     Private Sub fontcombobox_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles FontComboBox.DrawItem
-        Dim itemFont As Font
+        Dim itemFont As Font = Nothing
         e.DrawBackground()
         If ((e.State And DrawItemState.Focus) = DrawItemState.Focus) Then
             e.DrawFocusRectangle()
@@ -443,6 +444,8 @@ Partial Public Class Photo_Caption
                 itemFont = New Drawing.Font(family, 12, Drawing.FontStyle.Italic)
                 e.Graphics.DrawString(fontName, itemFont, itemBrush, e.Bounds)
             End If
+            If itemFont IsNot Nothing Then itemFont.Dispose()
+            family.Dispose()
         Finally
             If (Not (itemBrush) Is Nothing) Then
                 itemBrush.Dispose()
@@ -455,8 +458,10 @@ Partial Public Class Photo_Caption
     End Sub
     Private Sub FontComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontComboBox.SelectedIndexChanged
 
-        ' Shows the chosen family in the box itself at 12 points.
+        ' Shows the chosen family in the box itself at 12 points; the font it replaces is released.
+        Dim oldFont = Me.FontComboBox.Font
         Me.FontComboBox.Font = New Font(FontComboBox.Text, 12)
+        oldFont.Dispose()
         Timer1.Stop()
         Timer1.Start()
 
