@@ -225,8 +225,7 @@ Partial Public Class Photo_Caption
             'Read the contents of the file into a stream
             Current_File = PicDialog.FileName.ToString()
             ListBox1.Items.Add(Path.GetFileName(Current_File))
-            'Set the picture box to a copy of the image read from the stream; the copy needs no
-            'open stream, and the stream is closed even when the file is no picture
+            'Set the picture box to a copy of the image, which needs no open stream
             Using Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = Bitmap.FromStream(Image_Stream)
                 Original_Image.Image = New Bitmap(source)
             End Using

@@ -71,7 +71,7 @@ Partial Public Class Photo_Caption
                 ' "C:\a.jpg".
                 Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(0))
             End If
-            ' The picture box gets a copy of the image, which needs the stream no longer once it is closed.
+            ' The picture box gets a copy of the image, which needs no open stream.
             Using fs = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(fs)
                 Original_Image.Image = New Bitmap(source)
             End Using
