@@ -211,8 +211,8 @@ Partial Public Class Photo_Caption
         ' FilterIndex is 1-based, so this preselects the second filter entry.
         PicDialog.FilterIndex = 2
         PicDialog.RestoreDirectory = True
-        Dim probe_filename As String
-        Dim probedir As String
+        Dim photo_name As String
+        Dim photo_folder As String
         If PicDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' A cancelled dialog keeps the folder that is being stepped through.
             ImageNumber.Visible = False
@@ -231,15 +231,15 @@ Partial Public Class Photo_Caption
             End Using
             Image_Name.Visible = True
 
-            Dim image As Image
+            Dim size_probe As Image
             Dim imageold = Original_Image.Width
             ' The image is opened a second time only to read its size. Disposing it releases the
             ' lock FromFile holds on the file.
-            image = System.Drawing.Image.FromFile(Current_File)
-            Image_Width.Text = image.Size.Width
-            Image_Height.Text = image.Size.Height
+            size_probe = System.Drawing.Image.FromFile(Current_File)
+            Image_Width.Text = size_probe.Size.Width
+            Image_Height.Text = size_probe.Size.Height
 
-            image.Dispose()
+            size_probe.Dispose()
             Image_Name.Text = Current_File
 
             GetExif(Current_File)
@@ -287,9 +287,9 @@ Partial Public Class Photo_Caption
 
         ' These lines run even when the dialog was cancelled, so they rebuild from the image
         ' already shown. C:\Pics\a.jpg gives C:\Pics\tempa.jpg.
-        probe_filename = Path.GetFileName(Image_Name.Text)
-        probedir = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = Path.Combine(probedir, "temp" & probe_filename)
+        photo_name = Path.GetFileName(Image_Name.Text)
+        photo_folder = Path.GetDirectoryName(Image_Name.Text)
+        TempSave.Text = Path.Combine(photo_folder, "temp" & photo_name)
         lastsaved.Text = Image_Name.Text
 
         ' Stepping up and back raises ValueChanged even when the value is already 0, where the
@@ -389,7 +389,7 @@ Partial Public Class Photo_Caption
     ''' </summary>
     Private Sub Photo_Caption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        BindCombo2()
+        BindFontCombo()
         Font_Size.Height = 20
 
         FontComboBox.Text = "Arial"

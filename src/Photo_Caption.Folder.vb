@@ -37,10 +37,10 @@ Partial Public Class Photo_Caption
     End Sub
     Private Sub FolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FolderToolStripMenuItem.Click
         Dim fd As FolderBrowserDialog = New FolderBrowserDialog()
-        Dim A As String
-        Dim a1 As String
-        Dim a2 As String
-        Dim A3 As System.Drawing.Image
+        Dim extension As String
+        Dim photo_name As String
+        Dim photo_folder As String
+        Dim size_probe As System.Drawing.Image
         Dim filePath As String
         ' A cancelled dialog leaves the list, Folder_name and the shown image as they were.
         If fd.ShowDialog() = DialogResult.OK Then
@@ -50,11 +50,11 @@ Partial Public Class Photo_Caption
             For Each filePath In fileNames
                 ' Only the last three characters are compared, and only as "jpg" or "JPG". Names
                 ' ending in "Jpg" or ".jpeg" are not listed.
-                A = Microsoft.VisualBasic.Strings.Right(filePath, 3)
-                If A = "jpg" Then
+                extension = Microsoft.VisualBasic.Strings.Right(filePath, 3)
+                If extension = "jpg" Then
                     ListBox1.Items.Add(Path.GetFileName(filePath))
                 End If
-                If A = "JPG" Then
+                If extension = "JPG" Then
                     ListBox1.Items.Add(Path.GetFileName(filePath))
                 End If
             Next
@@ -72,16 +72,16 @@ Partial Public Class Photo_Caption
                 Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(0))
             End If
             ' The picture box gets a copy of the image, which needs no open stream.
-            Using fs = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(fs)
+            Using Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(Image_Stream)
                 Original_Image.Image = New Bitmap(source)
             End Using
             Image_Name.Text = Current_File
             ' This second Image is opened only to read the pixel size. It is disposed right after
             ' because Image.FromFile keeps the file locked until disposal.
-            A3 = System.Drawing.Image.FromFile(Current_File)
-            Image_Width.Text = A3.Size.Width 'Get the image Width
-            Image_Height.Text = A3.Size.Height
-            A3.Dispose()
+            size_probe = System.Drawing.Image.FromFile(Current_File)
+            Image_Width.Text = size_probe.Size.Width 'Get the image Width
+            Image_Height.Text = size_probe.Size.Height
+            size_probe.Dispose()
             CaptionTXT.Text = ""
             ImageNumber.Visible = True
             BackBtn.Visible = True
@@ -123,9 +123,9 @@ Partial Public Class Photo_Caption
         End If
         ' This runs even when no image was loaded, and then uses whatever Image_Name already
         ' holds. Example: "D:\Pics\a.jpg" gives "D:\Pics\tempa.jpg".
-        a1 = Path.GetFileName(Image_Name.Text)
-        a2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = Path.Combine(a2, "temp" & a1)
+        photo_name = Path.GetFileName(Image_Name.Text)
+        photo_folder = Path.GetDirectoryName(Image_Name.Text)
+        TempSave.Text = Path.Combine(photo_folder, "temp" & photo_name)
         NumericUpDown1.UpButton()
         NumericUpDown1.DownButton()
         ' Setting Value outside Minimum..Maximum throws ArgumentOutOfRangeException, so 0 must
@@ -137,37 +137,37 @@ Partial Public Class Photo_Caption
     End Sub
 
     Private Sub ForwardBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForwardBtn.Click
-        Dim list_count As Long
+        Dim last_index As Long
         Dim List_Index As Long
-        Dim Nextimageload As System.Drawing.Image
-        Dim A1 As String
-        Dim A2 As String
+        Dim size_probe As System.Drawing.Image
+        Dim photo_name As String
+        Dim photo_folder As String
         CaptionTXT.Text = ""
         ' The old description is cleared before GetExif. Otherwise an image without a description
         ' would inherit the previous one's text as its caption.
         Meta_Image_description.Text = ""
         ' This is the last valid index. For an empty list it is -1, so the test below fails and
         ' nothing loads.
-        list_count = ListBox1.Items.Count - 1
+        last_index = ListBox1.Items.Count - 1
         ' numID.Text is converted implicitly. Text that is not a number throws
         ' InvalidCastException.
         List_Index = numID.Text
 
-        If List_Index < list_count Then
+        If List_Index < last_index Then
             List_Index = List_Index + 1
 
             numID.Text = CStr(List_Index)
             Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(List_Index))
             ImageNumber.Text = CDbl(numID.Text) + 1
 
-            Using f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(f1)
+            Using Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(Image_Stream)
                 Original_Image.Image = New Bitmap(source)
             End Using
             Image_Name.Text = Current_File
-            Nextimageload = System.Drawing.Image.FromFile(Current_File)
-            Image_Width.Text = Nextimageload.Size.Width
-            Image_Height.Text = Nextimageload.Size.Height
-            Nextimageload.Dispose()
+            size_probe = System.Drawing.Image.FromFile(Current_File)
+            Image_Width.Text = size_probe.Size.Width
+            Image_Height.Text = size_probe.Size.Height
+            size_probe.Dispose()
             CaptionTXT.Text = ""
             imagew.Text = Image_Width.Text
             imageh.Text = Image_Height.Text
@@ -176,9 +176,9 @@ Partial Public Class Photo_Caption
                 CaptionTXT.Text = Meta_Image_description.Text
             End If
         End If
-        A1 = Path.GetFileName(Image_Name.Text)
-        A2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = Path.Combine(A2, "temp" & A1)
+        photo_name = Path.GetFileName(Image_Name.Text)
+        photo_folder = Path.GetDirectoryName(Image_Name.Text)
+        TempSave.Text = Path.Combine(photo_folder, "temp" & photo_name)
 
         NumericUpDown1.Value = 0
         NumericUpDown2.Value = 0
@@ -188,9 +188,9 @@ Partial Public Class Photo_Caption
     End Sub
     Private Sub BackBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackBtn.Click
         Dim List_Index As Long
-        Dim Nextimageload As System.Drawing.Image
-        Dim A1 As String
-        Dim A2 As String
+        Dim size_probe As System.Drawing.Image
+        Dim photo_name As String
+        Dim photo_folder As String
 
         CaptionTXT.Text = ""
         Meta_Image_description.Text = ""
@@ -201,14 +201,14 @@ Partial Public Class Photo_Caption
             numID.Text = CStr(List_Index)
             ImageNumber.Text = CDbl(numID.Text) + 1
             Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(List_Index))
-            Using f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(f1)
+            Using Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(Image_Stream)
                 Original_Image.Image = New Bitmap(source)
             End Using
             Image_Name.Text = Current_File
-            Nextimageload = System.Drawing.Image.FromFile(Current_File)
-            Image_Width.Text = Nextimageload.Size.Width
-            Image_Height.Text = Nextimageload.Size.Height
-            Nextimageload.Dispose()
+            size_probe = System.Drawing.Image.FromFile(Current_File)
+            Image_Width.Text = size_probe.Size.Width
+            Image_Height.Text = size_probe.Size.Height
+            size_probe.Dispose()
             CaptionTXT.Text = ""
             imagew.Text = Image_Width.Text
             imageh.Text = Image_Height.Text
@@ -217,9 +217,9 @@ Partial Public Class Photo_Caption
                 CaptionTXT.Text = Meta_Image_description.Text
             End If
         End If
-        A1 = Path.GetFileName(Image_Name.Text)
-        A2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = Path.Combine(A2, "temp" & A1)
+        photo_name = Path.GetFileName(Image_Name.Text)
+        photo_folder = Path.GetDirectoryName(Image_Name.Text)
+        TempSave.Text = Path.Combine(photo_folder, "temp" & photo_name)
         NumericUpDown1.Value = 0
         NumericUpDown2.Value = 0
         NumericUpDown3.Value = 0
@@ -227,9 +227,9 @@ Partial Public Class Photo_Caption
 
     End Sub
     Private Sub HomeBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomeBtn.Click
-        Dim Nextimageload As System.Drawing.Image
-        Dim A1 As String
-        Dim A2 As String
+        Dim size_probe As System.Drawing.Image
+        Dim photo_name As String
+        Dim photo_folder As String
 
         CaptionTXT.Text = ""
         numID.Text = 0
@@ -237,14 +237,14 @@ Partial Public Class Photo_Caption
         ' This needs at least one listed image, because Items(0) throws on an empty list. The
         ' button only becomes visible once a folder with images has been loaded.
         Current_File = Path.Combine(Folder_name.Text, ListBox1.Items(0))
-        Using f1 = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(f1)
+        Using Image_Stream = New FileStream(Current_File, FileMode.Open, FileAccess.Read), source = System.Drawing.Image.FromStream(Image_Stream)
             Original_Image.Image = New Bitmap(source)
         End Using
         Image_Name.Text = Current_File
-        Nextimageload = System.Drawing.Image.FromFile(Current_File)
-        Image_Width.Text = Nextimageload.Size.Width
-        Image_Height.Text = Nextimageload.Size.Height
-        Nextimageload.Dispose()
+        size_probe = System.Drawing.Image.FromFile(Current_File)
+        Image_Width.Text = size_probe.Size.Width
+        Image_Height.Text = size_probe.Size.Height
+        size_probe.Dispose()
         CaptionTXT.Text = ""
         Meta_Image_description.Text = ""
         imagew.Text = Image_Width.Text
@@ -253,9 +253,9 @@ Partial Public Class Photo_Caption
         If UseImgDesc.Checked = True Then
             CaptionTXT.Text = Meta_Image_description.Text
         End If
-        A1 = Path.GetFileName(Image_Name.Text)
-        A2 = Path.GetDirectoryName(Image_Name.Text)
-        TempSave.Text = Path.Combine(A2, "temp" & A1)
+        photo_name = Path.GetFileName(Image_Name.Text)
+        photo_folder = Path.GetDirectoryName(Image_Name.Text)
+        TempSave.Text = Path.Combine(photo_folder, "temp" & photo_name)
         NumericUpDown1.Value = 0
         NumericUpDown2.Value = 0
         NumericUpDown3.Value = 0
@@ -289,9 +289,9 @@ Partial Public Class Photo_Caption
                 Not e.KeyChar.Equals("."c)) Or cancel Then
             e.Handled = True          'If it's not a number, the key pressure is cancel.
         End If
-        Dim A1 As Integer
-        Dim A2 As Integer
-        Dim A3 As Integer
+        Dim image_height As Integer
+        Dim difference As Integer
+        Dim top_margin As Integer
         ' Enter counts as a control character, so it is not suppressed above and reaches this
         ' check.
         If e.KeyChar = ChrW(Keys.Return) Then
@@ -299,18 +299,18 @@ Partial Public Class Photo_Caption
             If Not IsNumeric(Margin_top.Text) Then
                 Margin_top.Text = 0
             End If
-            A1 = imageh.Text
-            A3 = Margin_top.Text
-            A2 = A1 + A3
+            image_height = imageh.Text
+            top_margin = Margin_top.Text
+            difference = image_height + top_margin
             ' The top margin may be negative, but not below minus the image height. For example,
             ' with height 600 and margin -700 the sum is -100, so the margin is set to -600.
-            If A2 > 0 Then    'A2 means the difference in pixels if positive use margin.top other wise change the margin.top
+            If difference > 0 Then    'difference is in pixels: if positive use margin.top other wise change the margin.top
                 ' Stop followed by Start restarts the countdown. A burst of changes then gives a
                 ' single Tick after the last one.
                 Timer1.Stop()
                 Timer1.Start()
             Else
-                Margin_top.Text = A1 * -1
+                Margin_top.Text = image_height * -1
                 Timer1.Stop()
                 Timer1.Start()
             End If
@@ -318,22 +318,22 @@ Partial Public Class Photo_Caption
     End Sub
 
     Private Sub Margin_top_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Margin_top.Leave
-        Dim A1 As Integer
-        Dim A2 As Integer
-        Dim A3 As Integer
+        Dim image_height As Integer
+        Dim difference As Integer
+        Dim top_margin As Integer
         If Not IsNumeric(Margin_top.Text) Then
             Margin_top.Text = 0
         End If
         ' imageh.Text and Margin_top.Text are converted to Integer implicitly; a lone "-" or "."
         ' became 0 above.
-        A1 = imageh.Text
-        A3 = Margin_top.Text
-        A2 = A1 + A3
-        If A2 > 0 Then  'A2 means the difference in pixels if positive use margin.top other wise change the margin.top
+        image_height = imageh.Text
+        top_margin = Margin_top.Text
+        difference = image_height + top_margin
+        If difference > 0 Then  'difference is in pixels: if positive use margin.top other wise change the margin.top
             Timer1.Stop()
             Timer1.Start()
         Else
-            Margin_top.Text = A1 * -1
+            Margin_top.Text = image_height * -1
             Timer1.Stop()
             Timer1.Start()
         End If
@@ -403,7 +403,7 @@ Partial Public Class Photo_Caption
             Timer1.Start()
         End If
     End Sub
-    Private Sub BindCombo2()
+    Private Sub BindFontCombo()
         ' OwnerDrawFixed is what makes FontComboBox raise DrawItem. ItemHeight 20 leaves room for
         ' the 12-point preview, about 16 pixels at 96 DPI.
         Me.FontComboBox.DrawMode = DrawMode.OwnerDrawFixed
@@ -471,7 +471,7 @@ Partial Public Class Photo_Caption
         Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.TableOfContents)
     End Sub
     Private Sub GetExif(ByVal imagePath As String)
-        Dim T1 As Integer
+        Dim index As Integer
         Dim theProperty As PropertyItem
         Dim exifValue As Byte()
 
@@ -483,20 +483,20 @@ Partial Public Class Photo_Caption
         ' The property items are read from the file itself: an image read from a stream carries
         ' none under libgdiplus.
         Dim img As Image = Image.FromFile(imagePath.Trim())
-        For T1 = 0 To img.PropertyIdList.Length - 1 ' For each image property
+        For index = 0 To img.PropertyIdList.Length - 1 ' For each image property
 
-            theProperty = img.GetPropertyItem(img.PropertyIdList(T1))
+            theProperty = img.GetPropertyItem(img.PropertyIdList(index))
             ' Build exif property detail string
 
             exifValue = theProperty.Value
-            If img.PropertyIdList(T1) = "20507" Then
-                THUMBNAIL_ID = img.PropertyIdList(T1)
+            If img.PropertyIdList(index) = "20507" Then
+                THUMBNAIL_ID = img.PropertyIdList(index)
             End If
             ' Add it to the list.
-            Exif_List.Items.Add(Lookup_Exif_Property(Hex(img.PropertyIdList(T1))) & " = " & Convert_Property_Value(exifValue, CStr(theProperty.Type)))
+            Exif_List.Items.Add(Lookup_Exif_Property(Hex(img.PropertyIdList(index))) & " = " & Convert_Property_Value(exifValue, CStr(theProperty.Type)))
             ' Load the image description and show it to the user. The user can modify the content, but the modification has no effect on the Exif info inside the image.
             If Casebox.Text = "1" Then
-                Meta_Image_description.Text = Lookup_Exif_Property(Hex(img.PropertyIdList(T1))) & " = " & Convert_Property_Value(exifValue, CStr(theProperty.Type))
+                Meta_Image_description.Text = Lookup_Exif_Property(Hex(img.PropertyIdList(index))) & " = " & Convert_Property_Value(exifValue, CStr(theProperty.Type))
                 Meta_Image_description.Text = Convert_Property_Value(exifValue, CStr(theProperty.Type))
                 Casebox.Text = "0"
             End If
