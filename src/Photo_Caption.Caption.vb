@@ -36,9 +36,7 @@ Partial Public Class Photo_Caption
 
         ' The size must lie within NumericUpDown5's Minimum and Maximum, or assigning Value
         ' throws. Font_Size must hold a whole number for CInt.
-        Dim x As Integer
-        x = CInt(Font_Size.Text)
-        NumericUpDown5.Value = x
+        NumericUpDown5.Value = CInt(Font_Size.Text)
         imagew.Text = Image_Width.Text
         imageh.Text = Image_Height.Text
 
@@ -174,16 +172,16 @@ Partial Public Class Photo_Caption
         ' The four tests cover every Bold and Italic combination, so the dialog always opens with
         ' a font set.
         If Bold_Check.Checked = True And Italic_Check.Checked = False Then
-            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Bold)
+            FontDialog.Font = New Font(FontComboBox.Text, F_Size, FontStyle.Bold)
         End If
         If Bold_Check.Checked = False And Italic_Check.Checked = True Then
-            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Italic)
+            FontDialog.Font = New Font(FontComboBox.Text, F_Size, FontStyle.Italic)
         End If
         If Bold_Check.Checked = True And Italic_Check.Checked = True Then
-            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Bold Or FontStyle.Italic)
+            FontDialog.Font = New Font(FontComboBox.Text, F_Size, FontStyle.Bold Or FontStyle.Italic)
         End If
         If Bold_Check.Checked = False And Italic_Check.Checked = False Then
-            FontDialog.Font = New Font(FontComboBox.Text, CType(F_Size, Single), FontStyle.Regular)
+            FontDialog.Font = New Font(FontComboBox.Text, F_Size, FontStyle.Regular)
         End If
 
         'calls the dialog box; a cancelled dialog changes nothing
@@ -232,7 +230,6 @@ Partial Public Class Photo_Caption
             Image_Name.Visible = True
 
             Dim size_probe As Image
-            Dim imageold = Original_Image.Width
             ' The image is opened a second time only to read its size. Disposing it releases the
             ' lock FromFile holds on the file.
             size_probe = System.Drawing.Image.FromFile(Current_File)
@@ -309,12 +306,9 @@ Partial Public Class Photo_Caption
         ' into the description field instead.
         If saveimdesonly.Checked = False Then
 
-            Dim saveonlyname As String
             Dim SaveDialog = New SaveFileDialog
 
-            saveonlyname = Path.GetFileName(lastsaved.Text)
-
-            SaveDialog.FileName = saveonlyname
+            SaveDialog.FileName = Path.GetFileName(lastsaved.Text)
 
             SaveDialog.Filter = "JPG files (*.Jpg)|*.JPG|All files (*.*)|*.*"
 
@@ -334,13 +328,9 @@ Partial Public Class Photo_Caption
             lastsaved.Text = SaveDialog.FileName
 
 
-            Dim tempnam As String
-
-            tempnam = TempSave.Text
-
             ' The temp copy is removed only after a real save.
-            If System.IO.File.Exists(tempnam) Then
-                File.Delete(tempnam)
+            If File.Exists(TempSave.Text) Then
+                File.Delete(TempSave.Text)
             End If
         Else
             lastsaved.Text = Current_File
@@ -398,11 +388,8 @@ Partial Public Class Photo_Caption
         HelpProvider1.HelpNamespace = strHelpPath
         i00SpellCheck.SpellCheckFormExtension.EnableSpellCheck(Me.CaptionTXT)
 
-        Dim SelClass As Object
-
         ' GetValue returns Nothing when the key is absent, which leaves the text box empty.
-        SelClass = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Classes\.jpg", "", Nothing)
-        JpgASSocProgram.Text = SelClass
+        JpgASSocProgram.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Classes\.jpg", "", Nothing)
 
         JpgASSocProgram.Text = JpgASSocProgram.Text.Replace(".jpg", "")
 

@@ -448,7 +448,6 @@ Partial Public Class Photo_Caption
             loadedImage.SetPropertyItem(propItem)
             ' The file is always re-encoded as JPEG, whatever its original format was.
             loadedImage.Save(newfullpath, ImageFormat.Jpeg)
-            loadedImage.Dispose()
         End Using
         ' The original is deleted before the temporary copy is renamed over it. If Save throws,
         ' this line is never reached and the original stays intact. If Rename fails, only the
@@ -457,7 +456,7 @@ Partial Public Class Photo_Caption
         Rename(newfullpath, lastsaved.Text)
         ' The confirmation appears only when the checkbox is ticked. The save itself always
         ' happens.
-        If saveimdesonly.Checked = True Then MsgBox(("Meta Image Description Tag is Update with this Text: " & Meta_Image_description.Text))
+        If saveimdesonly.Checked = True Then MsgBox("Meta Image Description Tag is Update with this Text: " & Meta_Image_description.Text)
 
     End Sub
 
@@ -507,7 +506,6 @@ Partial Public Class Photo_Caption
             ' Update the property and save the file
             loadedImage.SetPropertyItem(propItem)
             loadedImage.Save(newfullpath, ImageFormat.Jpeg)
-            loadedImage.Dispose()
         End Using
 
         ' The delete and rename run after the Using block, once the Bitmap has released its lock

@@ -447,10 +447,9 @@ Partial Public Class Photo_Caption
             If itemFont IsNot Nothing Then itemFont.Dispose()
             family.Dispose()
         Finally
-            If (Not (itemBrush) Is Nothing) Then
+            If itemBrush IsNot Nothing Then
                 itemBrush.Dispose()
             End If
-            itemBrush = Nothing
         End Try
         ' This runs for every item painted, so opening or scrolling the list also restarts Timer1.
         Timer1.Stop()
@@ -478,8 +477,6 @@ Partial Public Class Photo_Caption
         Exif_List.ResetText()
         ' A photo without a description must not keep the previous photo's.
         Meta_Image_description.Text = ""
-        ' FileShare.Read lets other readers open the file while its metadata is read here.
-        Dim imageStream As Stream = New FileStream(imagePath.Trim(), FileMode.Open, FileAccess.Read, FileShare.Read)
         ' The property items are read from the file itself: an image read from a stream carries
         ' none under libgdiplus.
         Dim img As Image = Image.FromFile(imagePath.Trim())
@@ -519,7 +516,6 @@ Partial Public Class Photo_Caption
             End If
             Exif_List.Update()
         Next
-        imageStream.Close()
         img.Dispose()
     End Sub
     ''' <summary>
@@ -533,7 +529,7 @@ Partial Public Class Photo_Caption
             Case 1 ' unsigned byte
                 ' An empty value array makes this index throw. The same applies to every
                 ' BitConverter read below when fewer bytes are present than the type needs.
-                ValueString = (value(0)).ToString()
+                ValueString = value(0).ToString()
             Case 2 ' String
                 ' The bytes are converted as they are, so any terminating zero byte stays in the
                 ' string.
@@ -541,26 +537,26 @@ Partial Public Class Photo_Caption
             Case 3 ' unsigned short
                 ' Only the first value is decoded. For items with a count above one, the remaining
                 ' bytes are ignored.
-                ValueString = (BitConverter.ToUInt16(value, 0)).ToString()
+                ValueString = BitConverter.ToUInt16(value, 0).ToString()
             Case 4 ' long
-                ValueString = (BitConverter.ToInt32(value, 0)).ToString()
+                ValueString = BitConverter.ToInt32(value, 0).ToString()
             Case 5 ' Rational number each one composed into two longs. The first is the numerator and the second is the denominator. <<
                 ' A value stored as 1 and 250 displays as "1/250".
-                ValueString = (BitConverter.ToUInt32(value, 0)).ToString() & "/" & (BitConverter.ToUInt32(value, 4)).ToString()
+                ValueString = BitConverter.ToUInt32(value, 0).ToString() & "/" & BitConverter.ToUInt32(value, 4).ToString()
             Case 6 ' signed byte
-                ValueString = (value(0)).ToString()
+                ValueString = value(0).ToString()
             Case 7 ' undefined
                 ValueString = Encoding.ASCII.GetString(value) ' Agai considering it of string type.
             Case 8 ' signed short
-                ValueString = (BitConverter.ToInt16(value, 0)).ToString()
+                ValueString = BitConverter.ToInt16(value, 0).ToString()
             Case 9 ' signed long
-                ValueString = (BitConverter.ToInt32(value, 0)).ToString()
+                ValueString = BitConverter.ToInt32(value, 0).ToString()
             Case 10 ' two signed longs as a rational nb the first is the numerator and the 2nd is the denominator
-                ValueString = (BitConverter.ToInt32(value, 0)).ToString() & "/" & (BitConverter.ToInt32(value, 4)).ToString()
+                ValueString = BitConverter.ToInt32(value, 0).ToString() & "/" & BitConverter.ToInt32(value, 4).ToString()
             Case 11 ' Float
-                ValueString = (BitConverter.ToSingle(value, 0)).ToString()
+                ValueString = BitConverter.ToSingle(value, 0).ToString()
             Case 12 ' Double 64 bit
-                ValueString = (BitConverter.ToDouble(value, 0)).ToString()
+                ValueString = BitConverter.ToDouble(value, 0).ToString()
         End Select
         Return ValueString
 
