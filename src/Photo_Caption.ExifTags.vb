@@ -488,20 +488,20 @@ Partial Public Class Photo_Caption
             propItem.Type = 2 ' ASCII
 
             ' Write Software tag
-            Dim imgdes As String
-            imgdes = Meta_Software.Text
+            Dim software As String
+            software = Meta_Software.Text
             ' Set the new property value and length
             Dim i As Integer
             ' Len includes one byte for the terminating zero, so "Editor" gives 7.
-            propItem.Len = imgdes.Length + 1
+            propItem.Len = software.Length + 1
             ' The upper bound is Length, so the array has one spare trailing zero byte, which acts
             ' as the terminator.
-            Dim b(imgdes.Length) As Byte
+            Dim b(software.Length) As Byte
             propItem.Value = b
-            For i = 0 To imgdes.Length - 1
+            For i = 0 To software.Length - 1
                 ' Asc uses the current ANSI code page. Any code above 255 throws when it is
                 ' assigned to a Byte.
-                propItem.Value(i) = Asc(imgdes.Chars(i))
+                propItem.Value(i) = Asc(software.Chars(i))
             Next
             ' Update the property and save the file
             loadedImage.SetPropertyItem(propItem)
